@@ -31,10 +31,13 @@ Public Class frmMain
     Dim boolDontTrigger As Boolean = True
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        SetupForm()
-        ' The flag is cleared only after defaults and file values are in place, so loading never
-        ' marks the settings as custom.
-        boolDontTrigger = False
+        Try
+            SetupForm()
+        Finally
+            ' The flag is cleared only after defaults and file values are in place, so loading never
+            ' marks the settings as custom. It is cleared even when the file fails to load.
+            boolDontTrigger = False
+        End Try
     End Sub
 
     Private Sub SetupForm()
@@ -49,53 +52,57 @@ Public Class frmMain
         If strFoundFile.ToLower = strVideoFileName.ToLower Then
             'Load the file data
             FileOpen(1, strDefaultProfileDirectoryName & strVideoFileName, OpenMode.Input)
-            Do While Not EOF(1)
-                Dim strLine As String = LineInput(1)
-                ' Key and value are the first two space-separated tokens. A line with no space
-                ' makes index 1 throw.
-                Dim strKey As String = strLine.Split(" ")(0)
-                Dim strValue As String = strLine.Split(" ")(1)
+            Try
+                Do While Not EOF(1)
+                    Dim strLine As String = LineInput(1)
+                    ' Key and value are the first two space-separated tokens. A line with no space,
+                    ' such as a blank line, holds no setting and is skipped.
+                    If Not strLine.Contains(" ") Then Continue Do
+                    Dim strKey As String = strLine.Split(" ")(0)
+                    Dim strValue As String = strLine.Split(" ")(1)
 
-                Select Case strKey
-                    ' These settings are stored 1-based, so file value 3 becomes index 2 ("High").
-                    ' An out-of-range value makes the SelectedIndex setter throw.
-                    Case "VideoSettings.setTerrainQuality" : comboTerrain.SelectedIndex = Integer.Parse(strValue) - 1
-                    Case "VideoSettings.setGeometryQuality" : comboGeometry.SelectedIndex = Integer.Parse(strValue) - 1
-                    Case "VideoSettings.setLightingQuality" : comboLighting.SelectedIndex = Integer.Parse(strValue) - 1
-                    ' Dynamic lighting and shadows are 0-based because their lists start with
-                    ' "Off", so file value 0 selects "Off".
-                    Case "VideoSettings.setDynamicLightingQuality" : comboDynamicLight.SelectedIndex = Integer.Parse(strValue)
-                    Case "VideoSettings.setDynamicShadowsQuality" : comboDynamicShadows.SelectedIndex = Integer.Parse(strValue)
-                    Case "VideoSettings.setEffectsQuality" : comboEffects.SelectedIndex = Integer.Parse(strValue) - 1
-                    Case "VideoSettings.setTextureQuality" : comboTexture.SelectedIndex = Integer.Parse(strValue) - 1
-                    Case "VideoSettings.setTextureFilteringQuality" : comboTextureFiltering.SelectedIndex = Integer.Parse(strValue) - 1
-                    Case "VideoSettings.setResolution"
-                        strResolution = strValue
-                        lblDisplayMode.Text = strResolution
-                    Case "VideoSettings.setAntialiasing"
-                        Select Case strValue
-                            Case "Off" : comboAA.SelectedIndex = 0
-                            Case "2Samples" : comboAA.SelectedIndex = 1
-                            Case "4Samples" : comboAA.SelectedIndex = 2
-                            Case "6Samples" : comboAA.SelectedIndex = 3
-                        End Select
-                    ' The file stores a fraction, so 0.75 becomes 75. The trackbar only accepts
-                    ' 50-100, and any other result throws.
-                    Case "VideoSettings.setViewDistanceScale" : trackbarViewDistanceScale.Value = CInt(Double.Parse(strValue) * 100)
-                    Case "VideoSettings.setVideoOptionScheme"
-                        strVideoOptionScheme = strValue
+                    Select Case strKey
+                        ' These settings are stored 1-based, so file value 3 becomes index 2 ("High").
+                        ' An out-of-range value makes the SelectedIndex setter throw.
+                        Case "VideoSettings.setTerrainQuality" : comboTerrain.SelectedIndex = Integer.Parse(strValue) - 1
+                        Case "VideoSettings.setGeometryQuality" : comboGeometry.SelectedIndex = Integer.Parse(strValue) - 1
+                        Case "VideoSettings.setLightingQuality" : comboLighting.SelectedIndex = Integer.Parse(strValue) - 1
+                        ' Dynamic lighting and shadows are 0-based because their lists start with
+                        ' "Off", so file value 0 selects "Off".
+                        Case "VideoSettings.setDynamicLightingQuality" : comboDynamicLight.SelectedIndex = Integer.Parse(strValue)
+                        Case "VideoSettings.setDynamicShadowsQuality" : comboDynamicShadows.SelectedIndex = Integer.Parse(strValue)
+                        Case "VideoSettings.setEffectsQuality" : comboEffects.SelectedIndex = Integer.Parse(strValue) - 1
+                        Case "VideoSettings.setTextureQuality" : comboTexture.SelectedIndex = Integer.Parse(strValue) - 1
+                        Case "VideoSettings.setTextureFilteringQuality" : comboTextureFiltering.SelectedIndex = Integer.Parse(strValue) - 1
+                        Case "VideoSettings.setResolution"
+                            strResolution = strValue
+                            lblDisplayMode.Text = strResolution
+                        Case "VideoSettings.setAntialiasing"
+                            Select Case strValue
+                                Case "Off" : comboAA.SelectedIndex = 0
+                                Case "2Samples" : comboAA.SelectedIndex = 1
+                                Case "4Samples" : comboAA.SelectedIndex = 2
+                                Case "6Samples" : comboAA.SelectedIndex = 3
+                            End Select
+                        ' The file stores a fraction, so 0.75 becomes 75. The trackbar only accepts
+                        ' 50-100, and any other result throws.
+                        Case "VideoSettings.setViewDistanceScale" : trackbarViewDistanceScale.Value = CInt(Double.Parse(strValue, Globalization.CultureInfo.InvariantCulture) * 100)
+                        Case "VideoSettings.setVideoOptionScheme"
+                            strVideoOptionScheme = strValue
 
-                        ' Scheme "3" is custom. Any other value is used directly as the index into
-                        ' Low/Medium/High, which holds only while the list has three items.
-                        If strVideoOptionScheme = "3" Then
-                            comboOverallQuality.Items.Insert(0, "Custom")
-                            comboOverallQuality.SelectedIndex = 0
-                        Else
-                            comboOverallQuality.SelectedIndex = Integer.Parse(strVideoOptionScheme)
-                        End If
-                End Select
-            Loop
-            FileClose(1)
+                            ' Scheme "3" is custom. Any other value is used directly as the index into
+                            ' Low/Medium/High, which holds only while the list has three items.
+                            If strVideoOptionScheme = "3" Then
+                                comboOverallQuality.Items.Insert(0, "Custom")
+                                comboOverallQuality.SelectedIndex = 0
+                            Else
+                                comboOverallQuality.SelectedIndex = Integer.Parse(strVideoOptionScheme)
+                            End If
+                    End Select
+                Loop
+            Finally
+                FileClose(1)
+            End Try
         End If
     End Sub
 
@@ -157,7 +164,7 @@ Public Class frmMain
         End Select
 
         ' This is the inverse of the load scaling: 75 is written as 0.75.
-        PrintLine(1, "VideoSettings.setViewDistanceScale " & (trackbarViewDistanceScale.Value / 100).ToString)
+        PrintLine(1, "VideoSettings.setViewDistanceScale " & (trackbarViewDistanceScale.Value / 100).ToString(Globalization.CultureInfo.InvariantCulture))
 
         ' The scheme is chosen by item text, not index, because the index shifts when "Custom" is
         ' present. "Custom" writes 3, which LoadFile reads back as custom.

@@ -5,6 +5,7 @@ Public Class frmMainTests
     Private ReadOnly strProfile As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Battlefield 2 Demo", "Profiles", "Default")
     Private ReadOnly strVideoFile As String = Path.Combine(strProfile, "video.con")
     Private ReadOnly openForms As New List(Of Form)
+    Private ReadOnly startCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     Private Shared ReadOnly strCustomNames() As String = {"comboTerrain", "comboEffects", "comboGeometry", "comboTexture", "comboLighting",
         "comboDynamicShadows", "comboDynamicLight", "comboAA", "comboTextureFiltering"}
@@ -19,6 +20,7 @@ Public Class frmMainTests
         For Each f In openForms
             f.Dispose()
         Next
+        Threading.Thread.CurrentThread.CurrentCulture = startCulture
     End Sub
 
     Private Function StartForm() As Form
@@ -83,7 +85,7 @@ Public Class frmMainTests
     <Fact>
     Public Sub StartPutsEachLineOfVideoConInItsControl()
         File.WriteAllText(strVideoFile, String.Join(vbCrLf, {
-            "VideoSettings.setTerrainQuality 3", "VideoSettings.setGeometryQuality 2", "VideoSettings.setLightingQuality 1",
+            "VideoSettings.setTerrainQuality 3", "VideoSettings.setGeometryQuality 2", "VideoSettings.setLightingQuality 1", "",
             "VideoSettings.setDynamicLightingQuality 0", "VideoSettings.setDynamicShadowsQuality 3", "VideoSettings.setEffectsQuality 2",
             "VideoSettings.setTextureQuality 3", "VideoSettings.setTextureFilteringQuality 1", "VideoSettings.setResolution 1024x768@75Hz",
             "VideoSettings.setAntialiasing 4Samples", "VideoSettings.setViewDistanceScale 0.8", "VideoSettings.setVideoOptionScheme 3"}) & vbCrLf)
@@ -96,6 +98,15 @@ Public Class frmMainTests
         Assert.Equal("1024x768@75Hz", f.Controls("lblDisplayMode").Text)
         Assert.Equal("Custom,Low,Medium,High", OverallItems(f))
         Assert.Equal("Custom", Overall(f).SelectedItem)
+    End Sub
+
+    <Fact>
+    Public Sub StartWithALineThatFailsLeavesGenerateWorking()
+        File.WriteAllLines(strVideoFile, {"VideoSettings.setTerrainQuality 4"})
+        ' Mono reports the failed load and closes that form.
+        StartForm()
+        File.Delete(strVideoFile)
+        Assert.Equal("Successfully created video.con file.", ClickGenerate(StartForm()))
     End Sub
 
     <Fact>
@@ -140,6 +151,8 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub GenerateWritesVideoConThatStartReadsBack()
+        ' The file keeps a point as its decimal separator whatever the user's culture.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
         Dim f = StartForm()
         Combo(f, "comboTerrain").SelectedIndex = 2
         Combo(f, "comboDynamicShadows").SelectedIndex = 1
