@@ -169,10 +169,10 @@ Public Class frmMain
         ' The scheme is chosen by item text, not index, because the index shifts when "Custom" is
         ' present. "Custom" writes 3, which LoadFile reads back as custom.
         Select Case comboOverallQuality.SelectedItem.ToString
-            Case "Low" : strVideoOptionScheme = CStr(0)
-            Case "Medium" : strVideoOptionScheme = CStr(1)
-            Case "High" : strVideoOptionScheme = CStr(2)
-            Case "Custom" : strVideoOptionScheme = CStr(3)
+            Case "Low" : strVideoOptionScheme = "0"
+            Case "Medium" : strVideoOptionScheme = "1"
+            Case "High" : strVideoOptionScheme = "2"
+            Case "Custom" : strVideoOptionScheme = "3"
         End Select
 
         PrintLine(1, "VideoSettings.setVideoOptionScheme " & strVideoOptionScheme)
