@@ -180,7 +180,7 @@ Public Class frmMain
         FileClose(1)
     End Sub
 
-    Private Sub SetCustomDisplayMode()
+    Private Sub SetCustomOverallQuality()
         ' This is true during load and while a preset is applied. Only changes made by the user
         ' switch the overall quality to "Custom".
         If boolDontTrigger Then Return
@@ -195,39 +195,39 @@ Public Class frmMain
 
     'COMBO CHANGE EVENTS
     Private Sub comboTerrain_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboTerrain.SelectedIndexChanged
-        SetCustomDisplayMode()
+        SetCustomOverallQuality()
     End Sub
 
     Private Sub comboEffects_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboEffects.SelectedIndexChanged
-        SetCustomDisplayMode()
+        SetCustomOverallQuality()
     End Sub
 
     Private Sub comboGeometry_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboGeometry.SelectedIndexChanged
-        SetCustomDisplayMode()
+        SetCustomOverallQuality()
     End Sub
 
     Private Sub comboTexture_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboTexture.SelectedIndexChanged
-        SetCustomDisplayMode()
+        SetCustomOverallQuality()
     End Sub
 
     Private Sub comboLighting_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboLighting.SelectedIndexChanged
-        SetCustomDisplayMode()
+        SetCustomOverallQuality()
     End Sub
 
     Private Sub comboDynamicShadows_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboDynamicShadows.SelectedIndexChanged
-        SetCustomDisplayMode()
+        SetCustomOverallQuality()
     End Sub
 
     Private Sub comboDynamicLight_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboDynamicLight.SelectedIndexChanged
-        SetCustomDisplayMode()
+        SetCustomOverallQuality()
     End Sub
 
     Private Sub comboAA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboAA.SelectedIndexChanged
-        SetCustomDisplayMode()
+        SetCustomOverallQuality()
     End Sub
 
     Private Sub comboTextureFiltering_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboTextureFiltering.SelectedIndexChanged
-        SetCustomDisplayMode()
+        SetCustomOverallQuality()
     End Sub
 
     ''' <summary>
@@ -275,7 +275,7 @@ Public Class frmMain
 
     Private Sub comboOverallQuality_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboOverallQuality.SelectedIndexChanged
         ' The flag blocks re-entry. The preset loaders below change every combo, and each of those
-        ' changes would otherwise call SetCustomDisplayMode and put "Custom" back.
+        ' changes would otherwise call SetCustomOverallQuality and put "Custom" back.
         If boolDontTrigger Then Return
         boolDontTrigger = True
 
@@ -305,6 +305,6 @@ Public Class frmMain
     Private Sub trackbarViewDistanceScale_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles trackbarViewDistanceScale.ValueChanged
         ' The label is updated even while the flag is set, so it always matches the trackbar.
         labelViewDistanceScale.Text = trackbarViewDistanceScale.Value.ToString & "%"
-        SetCustomDisplayMode()
+        SetCustomOverallQuality()
     End Sub
 End Class
