@@ -1,6 +1,3 @@
-Imports Microsoft
-Imports System.IO
-
 Public Class frmMain
 
     ''' <summary>
